@@ -76,10 +76,10 @@ Public Class frmMain
         i = 0
         While R.Peek <> -1
             strLine = R.ReadLine
-            ' Forward slashes become backslashes so image file names join the Windows photos path.
-            ' This also changes the product code, which generatePhoto later strips of both slash
-            ' kinds.
-            strLine = strLine.Replace("/", "\")
+            ' Forward slashes become the system's folder separator so image file names join the
+            ' photos path. This also changes the product code, which generatePhoto later strips of
+            ' both slash kinds.
+            strLine = strLine.Replace("/", Path.DirectorySeparatorChar)
             ' A plain comma split, so quoted fields are not recognised. Each line needs at least
             ' two fields or strArray(1) throws.
             strArray = Split(strLine, ",")
@@ -207,7 +207,7 @@ Public Class frmMain
 
         ' Only the product code is trimmed. The image file name is used as read.
         productcode = productcode.Trim  'Trim the string of any surrounding whitespace
-        newPhotoPath = newPhotoPath & "\" & photofilename
+        newPhotoPath = newPhotoPath & Path.DirectorySeparatorChar & photofilename
 
         If System.IO.File.Exists(newPhotoPath) Then
 
@@ -271,7 +271,7 @@ Public Class frmMain
                 ' path.
                 productcode = productcode.Replace("/", "")
                 productcode = productcode.Replace("\", "")
-                csvd = txtThumbnailspath.Text & "\" & productcode & "-" & photoSize & ".jpg"
+                csvd = txtThumbnailspath.Text & Path.DirectorySeparatorChar & productcode & "-" & photoSize & ".jpg"
                 resizedBitmap.Save(csvd, ImageCodecInfo_JPEG, ImageEncoderParameters)
                 txtMessageBox.Text = txtMessageBox.Text & "Saved File: " & productcode & "-" & photoSize & ".jpg" & System.Environment.NewLine
                 txtMessageBox.Refresh()
