@@ -273,9 +273,12 @@ Public Class frmMain
                 productcode = productcode.Replace("\", "")
                 csvd = txtThumbnailspath.Text & Path.DirectorySeparatorChar & productcode & "-" & photoSize & ".jpg"
                 resizedBitmap.Save(csvd, ImageCodecInfo_JPEG, ImageEncoderParameters)
+                resizedBitmap.Dispose()
+                ImageEncoderParameters.Dispose()
                 txtMessageBox.Text = txtMessageBox.Text & "Saved File: " & productcode & "-" & photoSize & ".jpg" & System.Environment.NewLine
                 txtMessageBox.Refresh()
             End If
+            img.Dispose()
         Else
             txtMessageBox.Text = txtMessageBox.Text & "Could not open: " & photofilename & System.Environment.NewLine
             txtMessageBox.Refresh()
