@@ -287,11 +287,12 @@ Public Class frmMain
 
     ''' <summary>
     ''' The value shown is the count before this step is added. The bar keeps its default Maximum of
-    ''' 100, so counts above 100 are not assigned to it directly.
+    ''' 100, so counts above 100 are not assigned to it directly. A one-line CSV has no step size
+    ''' (100 / 0), so its only row shows 100.
     ''' </summary>
     Public Sub PerformProgressBarStep()
 
-        If progressCount > 1 And progressCount <= 100 Then
+        If progressBit <= 100 And progressCount <= 100 Then
             DemoProgressBar.Value = CInt(progressCount)
             ProgressLabel.Text = DemoProgressBar.Value.ToString & "% Done"
         Else : DemoProgressBar.Value = 100
