@@ -68,26 +68,26 @@ Public Class frmMain
         Dim i As Integer
 
         'Open The CSV File for Reading
-        Dim R As StreamReader = File.OpenText(txtCSVpath.Text)
-        'Set the array size of the CSV File based on the number of rows it contains
-        ReDim csvArray(numRows, 2)
+        Using R As StreamReader = File.OpenText(txtCSVpath.Text)
+            'Set the array size of the CSV File based on the number of rows it contains
+            ReDim csvArray(numRows, 2)
 
-        'Read through the entire CSV and place the ProductCode in Column 0 and ImageFileName in Column 1
-        i = 0
-        While R.Peek <> -1
-            strLine = R.ReadLine
-            ' Forward slashes become the system's folder separator so image file names join the
-            ' photos path. This also changes the product code, which generatePhoto later strips of
-            ' both slash kinds.
-            strLine = strLine.Replace("/", Path.DirectorySeparatorChar)
-            ' A plain comma split, so quoted fields are not recognised. Each line needs at least
-            ' two fields or strArray(1) throws.
-            strArray = Split(strLine, ",")
-            csvArray(i, 0) = strArray(0)
-            csvArray(i, 1) = strArray(1)
-            i += 1
-        End While
-        R.Close()
+            'Read through the entire CSV and place the ProductCode in Column 0 and ImageFileName in Column 1
+            i = 0
+            While R.Peek <> -1
+                strLine = R.ReadLine
+                ' Forward slashes become the system's folder separator so image file names join the
+                ' photos path. This also changes the product code, which generatePhoto later strips of
+                ' both slash kinds.
+                strLine = strLine.Replace("/", Path.DirectorySeparatorChar)
+                ' A plain comma split, so quoted fields are not recognised. Each line needs at least
+                ' two fields or strArray(1) throws.
+                strArray = Split(strLine, ",")
+                csvArray(i, 0) = strArray(0)
+                csvArray(i, 1) = strArray(1)
+                i += 1
+            End While
+        End Using
 
     End Sub
 
