@@ -181,7 +181,14 @@ Public Class frmMain
         _Timer.Enabled = True
         _Timer.Start()
 
-        generateThumbnails()
+        ' Go stays off during the run: DoEvents lets clicks through between rows, and a second
+        ' Go would start a run inside this one.
+        btnGo.Enabled = False
+        Try
+            generateThumbnails()
+        Finally
+            btnGo.Enabled = True
+        End Try
 
     End Sub
 
