@@ -200,7 +200,7 @@ Public Class frmMain
         Dim newPhotoPath As String
         Dim img As Image
         Dim resizedBitmap As Bitmap
-        Dim csvd As String
+        Dim thumbnailPath As String
         Dim pixwidth As Integer
         Dim pixheight As Integer
         ' New variables for Image Encoding for Enhanced Quality
@@ -278,8 +278,8 @@ Public Class frmMain
                 ' path.
                 productcode = productcode.Replace("/", "")
                 productcode = productcode.Replace("\", "")
-                csvd = txtThumbnailspath.Text & Path.DirectorySeparatorChar & productcode & "-" & photoSize & ".jpg"
-                resizedBitmap.Save(csvd, ImageCodecInfo_JPEG, ImageEncoderParameters)
+                thumbnailPath = txtThumbnailspath.Text & Path.DirectorySeparatorChar & productcode & "-" & photoSize & ".jpg"
+                resizedBitmap.Save(thumbnailPath, ImageCodecInfo_JPEG, ImageEncoderParameters)
                 resizedBitmap.Dispose()
                 ImageEncoderParameters.Dispose()
                 txtMessageBox.Text = txtMessageBox.Text & "Saved File: " & productcode & "-" & photoSize & ".jpg" & System.Environment.NewLine
