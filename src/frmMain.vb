@@ -121,19 +121,18 @@ Public Class frmMain
     ''' </summary>
     Private Sub generateThumbnails()
         Dim i As Integer
-        Dim numRows As Integer
+        Dim lastRow As Integer
 
         createCSVArray(getRowsOfCSVFile)
-        ' numRows is the last row index, not the count. With 5 lines it is 4 and progressBit is
-        ' 100 / 4 = 25.
-        numRows = getRowsOfCSVFile - 1
-        progressBit = 100 / numRows
+        ' With 5 lines lastRow is 4 and progressBit is 100 / 4 = 25.
+        lastRow = getRowsOfCSVFile - 1
+        progressBit = 100 / lastRow
         ' Avoid a progress step of zero
         If progressBit = 0 Then
             progressBit = 1
         End If
 
-        For i = 0 To numRows
+        For i = 0 To lastRow
             If cancelled = False Then
                 ' Generate the various photos for each record in the CSV file
                 If txtPhotoSize0.Text <> "0" Then
