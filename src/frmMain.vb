@@ -94,13 +94,12 @@ Public Class frmMain
     Public Function getRowsOfCSVFile() As Integer
         'Open The CSV File for Reading
         Dim R As StreamReader = File.OpenText(txtCSVpath.Text)
-        Dim strLine As Object
         Dim numRows As Integer
 
         'Count the Number of Rows in the CSV File
         numRows = 0
         While R.Peek <> -1
-            strLine = R.ReadLine
+            R.ReadLine()
             numRows += 1
         End While
         R.Close()
